@@ -1,0 +1,26 @@
+Module modRecursos
+
+    Public CFG_DIR As String
+    Public TMP_DIR As String
+    Public DATABASE_DIR As String
+    Public DEFAULT_DATABASE_DIR As String
+
+    Enum textPosition
+        TOP_LEFT
+        BOTTOM_CENTER
+        CENTER_CENTER
+    End Enum
+
+    Public Function stringToColor(t As String) As Color
+        Dim c As Integer, e As Integer, f As Integer, g As Integer
+        Dim p() As String = Split(t, ",", , vbTextCompare)
+        Try
+            ' Missing fields stay 0: "255,10,20" gives blue 0.
+            g = CInt(Val(p(0))) : c = CInt(Val(p(1))) : e = CInt(Val(p(2))) : f = CInt(Val(p(3)))
+        Catch ex As Exception
+        End Try
+        ' Values outside 0-255 throw here, outside the Try.
+        stringToColor = Color.FromArgb(g, c, e, f)
+    End Function
+
+End Module
