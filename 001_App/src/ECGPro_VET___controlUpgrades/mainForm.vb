@@ -160,11 +160,11 @@ Public Class mainForm
         Do
             Application.DoEvents()
             Select Case SerialPortHost.EcgDevice.timeoutState
-                Case classEQUIPO.timeout_states.send_driver_error
+                Case equipo.timeout_states.send_driver_error
                     'needs reset
                     MsgBox("There is no device active, check and retry. ", MsgBoxStyle.Information)
                     Exit Do
-                Case classEQUIPO.timeout_states.rx_timeout
+                Case equipo.timeout_states.rx_timeout
                     Dim ResponseMsgBox As MsgBoxResult
                     ResponseMsgBox = MsgBox("The device is not correctly configured, retry.", MsgBoxStyle.Exclamation)
                     Exit Do
