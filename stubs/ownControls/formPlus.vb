@@ -6,7 +6,8 @@ Imports System.Reflection
 Namespace ownControls
 
     ''' <summary>
-    ''' The program's form. Load runs CargaForm once; callers run PreparaForm each time before they
+    ''' The program's form. CargaForm runs once, before the first PreparaForm (the callers prepare a form
+    ''' before they first show it, drawing on it) or else on Load; callers run PreparaForm each time before they
     ''' show it; showAsDialog shows it modally. Every formPlus made is kept in formList so that a
     ''' language change reaches all of them (actualizaIdioma). KeyPreview is on: the forms answer
     ''' their function keys in their own KeyDown.
@@ -31,21 +32,26 @@ Namespace ownControls
             AddHandler Disposed, Sub() formList.Remove(Me)
         End Sub
 
-        ''' <summary>One-time setup; runs on the first Load.</summary>
+        ''' <summary>One-time setup; runs before the first PreparaForm or, if none came first, on the first Load.</summary>
         Public Overridable Sub CargaForm()
         End Sub
 
         ''' <summary>Readies the form before it is shown: the focus goes back to the form itself.</summary>
         Public Overridable Sub PreparaForm()
+            carga()
             ActiveControl = Nothing
         End Sub
 
         Protected Overrides Sub OnLoad(e As EventArgs)
+            carga()
+            MyBase.OnLoad(e)
+        End Sub
+
+        Private Sub carga()
             If Not cargado Then
                 cargado = True
                 CargaForm()
             End If
-            MyBase.OnLoad(e)
         End Sub
 
         ''' <summary>Shows the form modally (hiding it first if it was open) and returns how it closed.</summary>
