@@ -23,8 +23,9 @@ Public Class FormPrincipal
     Public readDatabase As Boolean = False
 
     ''' <summary>
-    ''' These values are used as list indexes in BotonEstado_Click and as filter values in
-    ''' BotonSearch_Click. Reordering or renumbering them changes both.
+    ''' These values are used as list indexes in BotonEstado_Click and, one less (the stored
+    ''' estudio.ESTADOS_ESTUDIO), as filter values in BotonSearch_Click. Reordering or renumbering
+    ''' them changes both.
     ''' </summary>
     Public Enum estado_busqueda As Byte
         TODOS = 0
@@ -466,9 +467,9 @@ Public Class FormPrincipal
 
         If estadoBusqueda <> 0 Then
             If Trim(filtroWhere).Equals("") Then
-                filtroWhere = "(estadoEstudio = '" & estadoBusqueda & "')"
+                filtroWhere = "(estadoEstudio = '" & (estadoBusqueda - 1) & "')"
             Else
-                filtroWhere = filtroWhere + " AND " + "(estadoEstudio = '" & estadoBusqueda & "')"
+                filtroWhere = filtroWhere + " AND " + "(estadoEstudio = '" & (estadoBusqueda - 1) & "')"
             End If
         End If
 
