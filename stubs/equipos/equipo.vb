@@ -93,11 +93,10 @@ Namespace equipos
                 Case comandos.idAnswer
                     leeFeatures(buffer, desde + 1)
                     Dim id As String = BitConverter.ToUInt32(buffer, desde + 5).ToString
-                    uniqueID = id
-                    If UID <> id Then
-                        UID = id
-                        RaiseEvent equipo_changed()
-                    End If
+                    ' Another device than the one last seen: the program re-reads its settings.
+                    Dim otro As Boolean = uniqueID <> "" AndAlso uniqueID <> id
+                    uniqueID = id : UID = id
+                    If otro Then RaiseEvent equipo_changed()
                 Case comandos.featuresAck
                     leeFeatures(buffer, desde + 1)
             End Select

@@ -10,7 +10,7 @@
 '                         baseline ~2048) separated by spaces, commas, semicolons or tabs; an optional 9th
 '                         number is the status word the device reports with it (bits 0-8: electrode RA, LA,
 '                         LL, V1..V6 off; bit 9: insto). Empty lines and lines starting with # are skipped.
-'                         The file is played in a loop.
+'                         The file is played in a loop, from its start again when the variable names another file.
 '
 ' Packets (64-byte reports). Write(bytes): bytes(0) = report id 0, bytes(1) = command:
 '   &H01 id request                       -> the device answers &H81
@@ -39,7 +39,7 @@ Namespace serieUSB
         Private Shared features(3) As Byte
         Private Shared ReadOnly idUnico As UInteger = 20240117UI
         Private Shared modoCont As Boolean
-        Private Shared muestras As List(Of Integer()), posMuestra As Integer
+        Private Shared muestras As List(Of Integer()), posMuestra As Integer, archivoMuestras As String
 
         Public ReadOnly worker As classWorker
         Private ReadOnly vendorID, productID As Integer
@@ -119,7 +119,7 @@ Namespace serieUSB
         Private Shared Sub cargaMuestras()
             Dim f As String = Environment.GetEnvironmentVariable("ECG_SAMPLES_FILE")
             If String.IsNullOrEmpty(f) Then f = Path.Combine(Path.GetDirectoryName(GetType(classSerieUSB).Assembly.Location), "muestras.txt")
-            muestras = New List(Of Integer())
+            muestras = New List(Of Integer()) : posMuestra = 0 : archivoMuestras = Environment.GetEnvironmentVariable("ECG_SAMPLES_FILE")
             For Each linea As String In File.ReadAllLines(f)
                 If linea.Trim = "" OrElse linea.TrimStart.StartsWith("#") Then Continue For
                 Dim v() As Integer = linea.Split(New Char() {" "c, ","c, ";"c, vbTab}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) CInt(s)).ToArray
@@ -131,7 +131,7 @@ Namespace serieUSB
 
         ''' <summary>Queues the sample packets due since continuous mode started (at most 1 s worth after a stall).</summary>
         Private Sub generaMuestras()
-            If muestras Is Nothing Then cargaMuestras()
+            If muestras Is Nothing OrElse archivoMuestras <> Environment.GetEnvironmentVariable("ECG_SAMPLES_FILE") Then cargaMuestras()
             Dim debidos As Long = CLng(Math.Floor(Now.Subtract(inicioStream).TotalSeconds * MUESTRAS_POR_SEGUNDO / MUESTRAS_POR_PAQUETE))
             If debidos - paquetesEnviados > MUESTRAS_POR_SEGUNDO \ MUESTRAS_POR_PAQUETE Then paquetesEnviados = debidos - MUESTRAS_POR_SEGUNDO \ MUESTRAS_POR_PAQUETE
             Do While paquetesEnviados < debidos
