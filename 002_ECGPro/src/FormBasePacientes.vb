@@ -146,7 +146,7 @@ Public Class FormBasePacientes
         ListElemento.Select()
 
         'comienza a editar los valores
-        For Each elemento In ListElemento.Items
+        For Each elemento In ListElemento.Items.Cast(Of Object).ToArray
             ' Only CANCELO ends the walk; ACEPTO and SKIP go on to the next column.
             If editaValorColumna(elemento, True) = respuestasEdicion.CANCELO Then
                 Exit For

@@ -138,7 +138,7 @@ Public Class FormBaseProf
         Me.ListElemento.EditMode = True
         Me.ListElemento.Select()
 
-        For Each objeto In Me.ListElemento.Items
+        For Each objeto In Me.ListElemento.Items.Cast(Of Object).ToArray
             If editaValorColumna(objeto, True) = respuestasEdicion.CANCELO Then
                 Exit For
             End If

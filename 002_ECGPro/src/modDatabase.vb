@@ -220,8 +220,7 @@ Public Module modDatabase
 
     ''' <summary>
     ''' Editing deletes every row whose id column equals the item's id and then inserts the item
-    ''' again. After the call, item_editar.id holds the id that getLastID returned for the new row,
-    ''' not the old one.
+    ''' again. The new row keeps the item's id.
     ''' </summary>
     Private Sub editaItem(ByRef DB As dbManager, table As dbManager.table, table_index_ID As String, ByRef item_editar As databaseReady)
 
@@ -261,7 +260,7 @@ Public Module modDatabase
         For Each conf In Configuraciones
             If conf.nombre = configname Then
                 conf.valor = configvalue
-                ' The setting is rewritten through delete and re-insert, so conf.id changes here.
+                ' The setting is rewritten through delete and re-insert, keeping conf.id.
                 ' The cached entry is updated in place, so Configuraciones stays in step.
                 editaItem(mainDatabase, tablaMainDbInfo, "id", conf)
                 Return

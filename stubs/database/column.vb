@@ -105,9 +105,12 @@ Namespace database
             End Get
         End Property
 
-        ''' <summary>Two lines for the owner-drawn lists: the title, then the value.</summary>
+        ''' <summary>
+        ''' For the owner-drawn lists: the name as the hidden key line, the title, then the value (which
+        ''' may take several lines).
+        ''' </summary>
         Public Overrides Function ToString() As String
-            Return titulo & vbNewLine & valorTexto
+            Return nombre & vbNewLine & titulo & vbNewLine & valorTexto
         End Function
 
         ''' <summary>

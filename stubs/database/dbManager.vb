@@ -130,14 +130,17 @@ Namespace database
             End Try
         End Function
 
-        ''' <summary>Inserts the item's values for the table's columns; the id is left to the database.</summary>
+        ''' <summary>
+        ''' Inserts the item's values for the table's columns. A new item (id -1) gets its id from the
+        ''' database; one that has an id keeps it (editaItem edits by deleting the row and adding it again).
+        ''' </summary>
         Public Function addRow(tabla As table, item As databaseReady) As Boolean
             If item Is Nothing OrElse Not openConnection() Then Return False
             Try
                 Dim nombres As New List(Of String), marcas As New List(Of String)
                 Using cmd As New SqliteCommand("", conexion)
                     For Each c In tabla.columns
-                        If c.tipo = enums.datatypes.autonumerico Then Continue For
+                        If c.tipo = enums.datatypes.autonumerico AndAlso item.id < 0 Then Continue For
                         nombres.Add("[" & c.nombre & "]")
                         marcas.Add("@p" & marcas.Count)
                         cmd.Parameters.AddWithValue(marcas(marcas.Count - 1), valorSql(item.get_column_value(c.nombre)))

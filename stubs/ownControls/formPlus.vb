@@ -48,9 +48,14 @@ Namespace ownControls
             MyBase.OnLoad(e)
         End Sub
 
-        ''' <summary>Shows the form modally (hiding it first if it was open) and returns how it closed.</summary>
+        ''' <summary>
+        ''' Shows the form modally (hiding it first if it was open) and returns how it closed. A form not
+        ''' loaded yet runs CargaForm before its window exists: under Mono a dialog whose CargaForm changes
+        ''' ShowInTaskbar during its modal Load re-creates its window and leaves the old one on screen.
+        ''' </summary>
         Public Function showAsDialog() As DialogResult
             If Visible Then Hide()
+            If Not cargado Then cargado = True : CargaForm()
             Return ShowDialog()
         End Function
 
