@@ -163,7 +163,8 @@ Public Class FormConfigDB
     End Sub
 
     Private Sub BotonAbrirCarpetaLocal_Click() Handles BotonAbrirCarpetaLocal.Click
-        Dim myProcess As Process = Process.Start("explorer.exe", modRecursos.DATABASE_DIR)
+        ' The folder goes with this system's separator: Mono reads "\" in the arguments as an escape.
+        Dim myProcess As Process = Process.Start("explorer.exe", modRecursos.DATABASE_DIR.Replace("\"c, IO.Path.DirectorySeparatorChar))
     End Sub
 
     Private Sub BotonDirectorioLocal_Click() Handles BotonDirectorioLocal.Click
