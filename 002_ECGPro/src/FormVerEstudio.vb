@@ -450,7 +450,6 @@ Public Class FormVerEstudio
 
             'guarda los datos binarios por un lado (hay que hacerlo porque es mas lento)
             editaEstudioData(.data)
-            .idData = .data.id
         End With
 
         'estudio normal
