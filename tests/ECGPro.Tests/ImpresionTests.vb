@@ -154,9 +154,13 @@ Public Class ImpresionTests
     <OneTimeTearDown>
     Public Sub Restaura()
         Borra(pac)
+        Dim fi = Programa.Forms.FormImpresion ' its boxes hold the parts chosen while the program runs
+        For Each c In {fi.CheckInfoPaciente, fi.CheckInfoEstudio, fi.CheckMarcas, fi.CheckMediciones, fi.CheckResultados}
+            c.Checked = True
+        Next
+        fi.CheckEstudioUnaHoja.Checked = False : fi.CheckApaisada.Checked = False
         imprime_EstudioUnaHoja = False : imprime_InfoPaciente = True : imprime_InfoEstudio = True
         imprime_Marcas = True : imprime_Mediciones = True : imprime_Resultados = True
-        Programa.Forms.FormImpresion.CheckApaisada.Checked = False
         impresoraSiempreGeneraPdf = False
     End Sub
 
@@ -293,6 +297,35 @@ Public Class ImpresionTests
         Finally
             imprime_InfoPaciente = True : imprime_InfoEstudio = True : imprime_Resultados = True : imprime_Mediciones = True : imprime_Marcas = True
         End Try
+    End Sub
+
+    ''' <summary>The measurements part: the marked complex and its values once measured, a note before.</summary>
+    <Test>
+    Public Sub MeasurementsArePrintedOnceTaken()
+        SeleccionaEstudio()
+        Programa.Forms.FormVerEstudio.PreparaForm()
+        estudioImpresion = estudioCargado
+        Dim e As Global.ecg.ecg = modComunicaciones.ecg
+        Dim sinMedir As String = Archivo("sinmedir.pdf"), unaHoja As String = Archivo("medida.pdf"), completo As String = Archivo("medidacompleta.pdf")
+        Dim vertical As ownControls.printer.ESTADOS_LANDSCAPE = ownControls.printer.ESTADOS_LANDSCAPE.PORTRAIT
+        Try
+            e.mediciones_clear()
+            modPrinterPlus.estudioUnaHoja_imprimir(True, vertical, sinMedir)
+            ' The points of one complex, as FormMediciones marks them on the trace.
+            e.medicionesComienzo = 100 : e.medicionesFin = 520
+            e.mediciones_inicioOndaP = 150 : e.mediciones_finOndaP = 190 : e.mediciones_inicioOndaQ = 220 : e.mediciones_puntoR = 235
+            e.mediciones_puntoJ = 260 : e.mediciones_inicioOndaT = 300 : e.mediciones_finOndaT = 380 : e.mediciones_proximoPuntoR = 500
+            e.medicionesEstado = Global.ecg.ecg.mediciones_estados.CON_MEDICIONES
+            modPrinterPlus.estudioUnaHoja_imprimir(True, vertical, unaHoja)
+            modPrinterPlus.estudioCompleto_imprimir(True, vertical, completo)
+        Finally
+            e.mediciones_clear()
+        End Try
+        Dim nota As String = mainStrings.GetString("sin_mediciones").Split("."c)(0) ' "Sin mediciones"
+        Assert.That(Texto(sinMedir), Does.Contain(nota).And.Not.Contain("QRS:"))
+        Assert.That(Texto(unaHoja), Does.Contain("PR:").And.Contain("QRS:").And.Contain("QT:").And.Not.Contain(nota))
+        Assert.That(Texto(completo, 1), Does.Contain("MEDICIONES").And.Not.Contain(nota))
+        Assert.That(Imagenes(completo).Where(Function(i) i.StartsWith("1 ") AndAlso Val(i.Split(" "c)(1)) > 1000), [Is].Not.Empty, "the measured complex")
     End Sub
 
 End Class
@@ -465,12 +498,15 @@ Public Class SalirTests
 
     <Test>
     Public Sub NoKeepsTheProgramRunningFromEveryMainScreen()
-        Dim fp = Programa.Forms.FormPrincipal
-        Dim pantallas As New Dictionary(Of Keys, ownControls.formPlus) From {
-            {Keys.F9, fp}, {Keys.F6, Programa.Forms.FormConfigGeneral}, {Keys.F7, Programa.Forms.FormAcercaDe}}
+        Dim fp = Programa.Forms.FormPrincipal, fc = Programa.Forms.FormConfigGeneral
+        ' Each screen, with the keys that open it from the main window and from the settings.
+        Dim pantallas As New List(Of (Form, Keys, Keys)) From {
+            (fp, Keys.None, Keys.None), (fc, Keys.F6, Keys.None), (Programa.Forms.FormConfigDB, Keys.F6, Keys.F4),
+            (Programa.Forms.FormAcercaDe, Keys.F7, Keys.None), (Programa.Forms.FormBasePacientes, Keys.F5, Keys.None)}
         For Each p In pantallas
-            If p.Value IsNot fp Then Tecla(fp, p.Key)
-            Dim f As ownControls.formPlus = p.Value
+            Dim f As Form = p.Item1
+            Tecla(fp, p.Item2)
+            Tecla(fc, p.Item3)
             Using m As New ModalAnswerer(DialogResult.No)
                 CType(f.Controls.Find("BotonSalir", True)(0), Button).PerformClick()
                 Tecla(f, Keys.F9)
