@@ -182,7 +182,7 @@ Public Class ImpresionTests
         Assert.That(ancho, [Is].GreaterThan(alto))
         Dim t As String = Texto(pdf, 1)
         Assert.That(t, Does.Contain("FIRULAIS").And.Contain("TOS NOCTURNA").And.Contain("MEDICIONES").And.Not.Contain("RESULTADOS"))
-        Assert.That(Texto(pdf, 2), Does.Contain("principal.pdf").And.Contain("Velocidad:"), "footer with the file name, trace captions")
+        Assert.That(Texto(pdf, 2), Does.Contain("principal.pdf").And.Match("(?m)^2$").And.Contain("Velocidad:"), "footer with the file name and page number, trace captions")
         Assert.That(Imagenes(pdf).Where(Function(i) i.StartsWith("2 ") AndAlso Val(i.Split(" "c)(1)) > 1000), [Is].Not.Empty, "the traces")
         Assert.That(Programa.Forms.FormPrincipal.Visible)
     End Sub
