@@ -170,10 +170,7 @@ Public Class FormConfigGeneral
                         If File.Exists(CFG_DIR & "imagenEncabezado.bmp") Then
                             File.Delete(CFG_DIR & "imagenEncabezado.bmp")
                         End If
-                        ' Written through a stream: GDI+ under Mono opens a path itself, without MONO_IOMAP.
-                        Using fs As New FileStream(CFG_DIR & "imagenEncabezado.bmp", FileMode.Create)
-                            bm.Save(fs, ImageFormat.Bmp)
-                        End Using
+                        bm.Save(CFG_DIR & "imagenEncabezado.bmp", ImageFormat.Bmp)
                     End Using
 
                     PreparaForm()

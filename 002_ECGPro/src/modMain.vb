@@ -34,19 +34,20 @@ Module modMain
 #Region "ARRANQUE"
     ''' <summary>
     ''' Sets the program's folders under baseDatos, by default the user's application data folder
-    ''' (ECGPro in it). Every path ends in a backslash, as the rest of the program appends file
-    ''' names to them.
+    ''' (ECGPro in it). Every path ends in the system's separator, as the rest of the program
+    ''' appends file names to them (images, too, which GDI+ opens without MONO_IOMAP).
     ''' </summary>
     Public Sub defineCarpetas(Optional ByVal baseDatos As String = "")
-        AppPath = My.Application.Info.DirectoryPath & "\"
+        Dim sep As String = IO.Path.DirectorySeparatorChar
+        AppPath = My.Application.Info.DirectoryPath & sep
         If baseDatos.Trim = "" Then
-            baseDatos = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & CARPETA_DATOS
+            baseDatos = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & sep & CARPETA_DATOS
         End If
-        If Right(baseDatos, 1) <> "\" Then baseDatos &= "\"
+        If Right(baseDatos, 1) <> sep Then baseDatos &= sep
         AppDataPath = baseDatos
-        CFG_DIR = AppDataPath & "config\"
-        TMP_DIR = AppDataPath & "tmp\"
-        DEFAULT_DATABASE_DIR = AppDataPath & "database\"
+        CFG_DIR = AppDataPath & "config" & sep
+        TMP_DIR = AppDataPath & "tmp" & sep
+        DEFAULT_DATABASE_DIR = AppDataPath & "database" & sep
         DATABASE_DIR = DEFAULT_DATABASE_DIR
         For Each d As String In {CFG_DIR, TMP_DIR, DEFAULT_DATABASE_DIR}
             IO.Directory.CreateDirectory(d)

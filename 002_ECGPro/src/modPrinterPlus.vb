@@ -33,8 +33,7 @@ Module modPrinterPlus
 
             ' The Using block disposes bm, which releases the file. The printable image therefore
             ' gets a clone that outlives it.
-            ' Read through a stream: GDI+ under Mono opens a path itself, without MONO_IOMAP's mapping.
-            Using bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(CFG_DIR & "imagenEncabezado.bmp")))
+            Using bm As New Bitmap(CFG_DIR & "imagenEncabezado.bmp")
                 rows.Add(New printer.printerTable.printerTableRow(New printer.printerImage(bm.Clone)))
             End Using
 
