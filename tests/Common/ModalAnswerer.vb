@@ -1,9 +1,10 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Test helper: answers the modal windows (MsgBox and dialogs) that a job opens, from a timer on
-''' the UI thread, and keeps the text each one showed. A handler may answer a window itself (fill
-''' a dialog, click a button) and return True; otherwise the window closes with Answer.
+''' Test helper: answers the modal windows (MsgBox and dialogs) that a job opens, the topmost
+''' first, from a timer on the UI thread, and keeps the text each one showed. A handler may answer
+''' a window itself (fill a dialog, click a button) and return True; otherwise the window closes
+''' with Answer.
 ''' </summary>
 Public Class ModalAnswerer
     Implements IDisposable
@@ -19,18 +20,23 @@ Public Class ModalAnswerer
         tick.Start()
     End Sub
 
+    ' Windows whose answer is under way: a handler may open, or meet, another modal window, which
+    ' the next tick answers while this one waits.
+    Private ReadOnly enCurso As New List(Of Form)
+
     Private Sub tick_Tick(sender As Object, e As EventArgs) Handles tick.Tick
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            If Not f.Modal OrElse Not f.Visible Then Continue For
-            tick.Stop()
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible AndAlso Not enCurso.Contains(w))
+        If f Is Nothing Then Exit Sub
+        enCurso.Add(f)
+        Try
             Seen.Add(TextOf(f))
             If Handler Is Nothing OrElse Not Handler(f) Then
                 f.DialogResult = Answer
                 f.Close()
             End If
-            tick.Start()
-            Exit For
-        Next
+        Finally
+            enCurso.Remove(f)
+        End Try
     End Sub
 
     ''' <summary>A message box's message, or else the window's title.</summary>
