@@ -47,7 +47,6 @@ Namespace database
         Public nombre As String
         Public titulo As String
         Public tipo As enums.datatypes
-        Public valorDefault As Object
         Public edicion As String
         Public opciones As New List(Of String)
         Public valor As Object
@@ -58,8 +57,7 @@ Namespace database
             Me.tipo = tipo
             Me.edicion = If(edicion, "").ToUpper
             If opciones IsNot Nothing Then Me.opciones.AddRange(opciones)
-            Me.valorDefault = convierte(tipo, valorDefault)
-            Me.valor = Me.valorDefault
+            Me.valor = convierte(tipo, valorDefault)
         End Sub
 
         Public ReadOnly Property soloLectura As Boolean

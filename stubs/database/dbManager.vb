@@ -16,12 +16,10 @@ Namespace database
 
         ''' <summary>A table of the database, with the columns it is created from.</summary>
         Public Class table
-            Public db As dbManager
             Public name As String
             Public columns As New List(Of column)
 
             Public Sub New(db As dbManager, name As String)
-                Me.db = db
                 Me.name = name
             End Sub
         End Class
@@ -50,7 +48,7 @@ Namespace database
         ''' without it a missing one is reported (a message box if mostrarMensajes) and gives False.
         ''' The connection is left open.
         ''' </summary>
-        Public Function checkDatabase(crear As Boolean, Optional mostrarMensajes As Boolean = False) As Boolean
+        Public Function checkDatabase(crear As Boolean, mostrarMensajes As Boolean) As Boolean
             closeConnection()
             Dim ruta As String = archivo()
             If ruta = "" Then Return False
@@ -157,7 +155,7 @@ Namespace database
         ''' SELECT _select FROM the table [WHERE _where] [ORDER BY _orderby], with the parametros
         ''' bound by name. Returns Nothing on failure.
         ''' </summary>
-        Public Function readRows(tabla As table, _select As String, _where As String, _orderby As String, Optional parametros As parametro() = Nothing) As DataSet
+        Public Function readRows(tabla As table, _select As String, _where As String, _orderby As String, parametros As parametro()) As DataSet
             If Not openConnection() Then Return Nothing
             Try
                 Using cmd As New SqliteCommand("SELECT " & If(Trim(_select) = "", "*", _select) & " FROM [" & tabla.name & "]" & clausula(" WHERE ", _where) & clausula(" ORDER BY ", _orderby), conexion)
