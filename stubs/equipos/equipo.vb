@@ -27,7 +27,6 @@ Namespace equipos
 
         Public Event equipo_changed()
 
-        Public ReadOnly nombre As String
         Public ReadOnly productID, vendorID As Short
         ''' <summary>Samples per second per channel (the engine is made for 500).</summary>
         Public ReadOnly pointsPerSecond As Integer = 500
@@ -50,16 +49,13 @@ Namespace equipos
         ''' <summary>Set when the device never answers its id: the next samples then give UID "0" (no id, no features).</summary>
         Public disableUniqueIdTest As Boolean
 
-        Protected Sub New(nombre As String, productID As Short, vendorID As Short, hasUniqueID As Boolean)
-            Me.nombre = nombre : Me.productID = productID : Me.vendorID = vendorID : Me.hasUniqueID = hasUniqueID
+        Protected Sub New(productID As Short, vendorID As Short, hasUniqueID As Boolean)
+            Me.productID = productID : Me.vendorID = vendorID : Me.hasUniqueID = hasUniqueID
         End Sub
 
         ''' <summary>Feature bit 0 of EnabledFeatures1 (box 1 in 001_App) lets a study be saved.</summary>
         Public Function Features_CanSave() As Boolean
-            Return Features_CanSave(EnabledFeatures1)
-        End Function
-        Public Function Features_CanSave(features1 As Byte) As Boolean
-            Return (features1 And &H1) <> 0
+            Return (EnabledFeatures1 And &H1) <> 0
         End Function
         ''' <summary>Feature bit 1 of EnabledFeatures1 (box 2 in 001_App) lets a study be measured.</summary>
         Public Function Features_CanMeasure() As Boolean
@@ -112,7 +108,7 @@ Namespace equipos
     Public Class ecgVet01
         Inherits equipo
         Public Sub New()
-            MyBase.New("ECGVET-01", 3841, 1240, True)
+            MyBase.New(3841, 1240, True)
         End Sub
     End Class
 
@@ -120,7 +116,7 @@ Namespace equipos
     Public Class ecg_generico
         Inherits equipo
         Public Sub New()
-            MyBase.New("ECG_GENERICO", 0, 0, False)
+            MyBase.New(0, 0, False)
         End Sub
     End Class
 End Namespace
