@@ -76,7 +76,6 @@ Namespace ecg
         Private Shared ReadOnly entradas() As Integer = {0, 1, 6, 7, 8, 9, 10, 11} ' input channel -> lead
         Private Shared ReadOnly nombres() As String = {"I", "II", "III", "aVR", "aVL", "aVF", "V1", "V2", "V3", "V4", "V5", "V6"}
 
-        Public modo As modos
         Public InputRange As strMinMax
         Public Resolucion As Single
         Public mVFondoEscala As Single
@@ -111,7 +110,6 @@ Namespace ecg
         Private integ, pico As Double, energias() As Double, enQRS As Boolean, inicioQRS, ultimoR As Integer
 
         Public Sub New(modo As modos, minimo As Integer, maximo As Integer, mVFondoEscala As Single, maxLen As Integer, pointsPerSecond As Integer)
-            Me.modo = modo
             InputRange = New strMinMax With {.min = minimo, .max = maximo}
             Resolucion = maximo - minimo
             Me.mVFondoEscala = mVFondoEscala
