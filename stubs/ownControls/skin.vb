@@ -60,13 +60,7 @@ Namespace ownControls
             toolStrip
         End Enum
 
-        Public ReadOnly nombre As String
-
-        Public Sub New(nombre As String)
-            Me.nombre = nombre
-        End Sub
-
-        Public Shared ReadOnly colorSkin_standard As New skin("standard")
+        Public Shared ReadOnly colorSkin_standard As New skin
     End Class
 
     ''' <summary>Holds no members of its own: the callers import it beside the library's enums.</summary>

@@ -30,13 +30,13 @@ Namespace ownControls
                 Dim b() As Double = nb(Math.Cos(w), al)
                 Return New etapa(b(0) / a0, b(1) / a0, b(2) / a0, -2 * Math.Cos(w) / a0, (1 - al) / a0)
             End Function
-            Public Shared Function pasabajos(fc As Double, fs As Double, Optional q As Double = 0.7071) As etapa
+            Public Shared Function pasabajos(fc As Double, fs As Double, q As Double) As etapa
                 Return rbj(fc, fs, q, Function(c, al) New Double() {(1 - c) / 2, 1 - c, (1 - c) / 2})
             End Function
-            Public Shared Function pasaaltos(fc As Double, fs As Double, Optional q As Double = 0.7071) As etapa
-                Return rbj(fc, fs, q, Function(c, al) New Double() {(1 + c) / 2, -(1 + c), (1 + c) / 2})
+            Public Shared Function pasaaltos(fc As Double, fs As Double) As etapa
+                Return rbj(fc, fs, 0.7071, Function(c, al) New Double() {(1 + c) / 2, -(1 + c), (1 + c) / 2})
             End Function
-            Public Shared Function notch(f0 As Double, fs As Double, Optional q As Double = 10) As etapa
+            Public Shared Function notch(f0 As Double, fs As Double, q As Double) As etapa
                 Return rbj(f0, fs, q, Function(c, al) New Double() {1, -2 * c, 1})
             End Function
         End Class
