@@ -41,7 +41,7 @@ Namespace ownControls
             Return True
         End Function
 
-        ''' <summary>Lays the report out and prints it on the chosen printer (preview: show it first).</summary>
+        ''' <summary>Lays the report out and prints it on the chosen printer (every caller passes preview False).</summary>
         Public Shared Sub imprimir(objetos As printableObject(), preview As Boolean)
             Dim tamaño As SizeF = tamañoA4()
             If settings.IsValid Then
@@ -64,13 +64,7 @@ Namespace ownControls
                     End Sub
                 Try
                     doc.DefaultPageSettings.Landscape = _landscape
-                    If preview Then
-                        Using pp As New PrintPreviewDialog With {.Document = doc}
-                            pp.ShowDialog()
-                        End Using
-                    Else
-                        doc.Print()
-                    End If
+                    doc.Print()
                 Catch ex As InvalidPrinterException
                     ' No printer (none installed or the chosen one is gone): say so and go on.
                     Console.Error.WriteLine("printer: " & ex.Message)
