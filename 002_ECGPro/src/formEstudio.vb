@@ -256,7 +256,6 @@ Public Class FormEstudio
             desconectar()
             muestraBotonPlay()
             BotonVolver.Enabled = True
-            MsgBox(modMain.mainStrings.GetString("equipo_no_conectado"), MsgBoxStyle.Exclamation, modMain.mainStrings.GetString("atencion").ToUpper)
         End If
 
         ' Options is re-enabled whether or not the connection succeeded, so it stays available

@@ -6,8 +6,9 @@ Imports ownControls.controlDrawingFunctions
 Namespace ownControls
 
     ''' <summary>
-    ''' A Button with its text in CharacterCasing, its own disabled look (DisabledColor wash, text in
-    ''' DisabledForecolor) and, with custom_drawCustom, a face painted in the custom_* colours.
+    ''' A Button with its text in CharacterCasing, its own face showing every word of the text, its own
+    ''' disabled look (DisabledColor wash, text in DisabledForecolor) and, with custom_drawCustom, a
+    ''' face painted in the custom_* colours.
     ''' </summary>
     Public Class buttonPlus
         Inherits Button
@@ -102,8 +103,11 @@ Namespace ownControls
             If custom_drawCustom Then
                 dibujaFondo(e.Graphics, ClientRectangle, controlBackGroundshapes.rounded, If(Enabled, custom_fillColor, custom_disabledColor), custom_borderColor)
             ElseIf Enabled Then
-                MyBase.OnPaint(e)
-                Return
+                ' Mono's own face lays an image's text out on one line: the face is drawn here, raised, sunken while pressed.
+                Dim pulsado As Boolean = Capture AndAlso MouseButtons = MouseButtons.Left AndAlso ClientRectangle.Contains(PointToClient(MousePosition))
+                Using b As New SolidBrush(BackColor) : e.Graphics.FillRectangle(b, ClientRectangle) : End Using
+                ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, If(pulsado, Border3DStyle.Sunken, Border3DStyle.Raised))
+                If Focused AndAlso ShowFocusCues Then ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(ClientRectangle, -4, -4))
             ElseIf DisabledColor.A > 0 Then
                 Using b As New SolidBrush(Color.FromArgb(Math.Min(96, CInt(DisabledColor.A)), DisabledColor)) : e.Graphics.FillRectangle(b, ClientRectangle) : End Using
             End If
@@ -425,8 +429,41 @@ Namespace ownControls
         End Sub
     End Class
 
+    ''' <summary>
+    ''' An HScrollBar whose Maximum is the last value the user reaches: the thumb and the arrows cover
+    ''' Minimum..Maximum (a plain HScrollBar stops at Maximum - LargeChange + 1).
+    ''' </summary>
     Public Class hscrollBarPlus
         Inherits HScrollBar
+
+        Private maximo As Integer = MyBase.Maximum, paso As Integer = MyBase.LargeChange
+
+        Public Sub New()
+            MyBase.Maximum = maximo + paso - 1
+        End Sub
+
+        Public Shadows Property Maximum As Integer
+            Get
+                Return maximo
+            End Get
+            Set(v As Integer)
+                maximo = v
+                If v < Minimum Then Minimum = v
+                MyBase.Maximum = v + paso - 1
+                If Value > v Then Value = v
+            End Set
+        End Property
+
+        Public Shadows Property LargeChange As Integer
+            Get
+                Return paso
+            End Get
+            Set(v As Integer)
+                MyBase.LargeChange = v
+                paso = v
+                MyBase.Maximum = maximo + paso - 1
+            End Set
+        End Property
 
         ''' <summary>The value, brought inside Minimum..Maximum instead of failing.</summary>
         Public Property safeScrollValue As Integer

@@ -71,8 +71,18 @@ Namespace ownControls
             If Modal AndAlso Opacity < 1 Then Opacity = 1
         End Sub
 
-        ''' <summary>The colour skin; the forms set modColores.selectedColorSkin.</summary>
-        Public Property skin As skin = ownControls.skin.colorSkin_standard
+        Private _skin As skin = ownControls.skin.colorSkin_standard
+
+        ''' <summary>The colour skin; the forms set modColores.selectedColorSkin, which colours their controls.</summary>
+        Public Property skin As skin
+            Get
+                Return _skin
+            End Get
+            Set(value As skin)
+                _skin = value
+                value.aplica(Controls)
+            End Set
+        End Property
 
         ''' <summary>
         ''' Re-reads the form's localized resources in the current UI culture: the designer's

@@ -5,7 +5,8 @@ Namespace ownControls
     ''' <summary>
     ''' A colour skin: what colour each kind of element (skinElements, with skinIndex choosing among
     ''' its shades) takes. The only skin the program uses is colorSkin_standard, the colours the
-    ''' designers were drawn with, so applying it keeps every control's designer colours.
+    ''' designers were drawn with; of these the designers leave one to the skin: the back colour of
+    ''' the lists (listbox, listboxPlus, optionsListBox), white, which their rows alternate with BackColor2.
     ''' </summary>
     Public Class skin
 
@@ -61,6 +62,15 @@ Namespace ownControls
         End Enum
 
         Public Shared ReadOnly colorSkin_standard As New skin
+
+        ''' <summary>Gives the skin's colours to the controls and those inside them.</summary>
+        Friend Sub aplica(controles As Control.ControlCollection)
+            For Each c As Control In controles
+                Dim l As listboxPlus = TryCast(c, listboxPlus)
+                If l IsNot Nothing AndAlso {skinElements.listbox, skinElements.listboxPlus, skinElements.optionsListBox}.Contains(l.skinElement) Then l.BackColor = Color.White
+                aplica(c.Controls)
+            Next
+        End Sub
     End Class
 
     ''' <summary>Holds no members of its own: the callers import it beside the library's enums.</summary>

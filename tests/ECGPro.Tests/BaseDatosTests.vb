@@ -114,6 +114,7 @@ Public Class BaseDatosTests
         End Using
         fb.BotonGuardar.PerformClick()
         Assert.That(Nombres(fb.ListBase), [Is].EquivalentTo({"REX", "LUNA"}))
+        Assert.That(Ui.Legible(fb.ListBase), "every patient's name can be read")
         Assert.That(DirectCast(fb.ListBase.SelectedItem, paciente).get_column_value("edad"), [Is].EqualTo("5 MESES"))
 
         Dim cajas = {fb.TextParametro1, fb.TextParametro2, fb.TextParametro3}

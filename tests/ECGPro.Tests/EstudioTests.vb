@@ -10,6 +10,52 @@ Friend NotInheritable Class Ui
         Application.DoEvents()
     End Sub
 
+    Private Shared Function Foto(c As Control) As Bitmap
+        Dim b As New Bitmap(c.Width, c.Height)
+        c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+        Return b
+    End Function
+
+    ''' <summary>Whether every row of the list shows dark text on a light ground (or light on dark).</summary>
+    Friend Shared Function Legible(l As ListBox) As Boolean
+        Using b As Bitmap = Foto(l)
+            Return Enumerable.Range(0, l.Items.Count).All(
+                Function(i)
+                    Dim r As Rectangle = Rectangle.Intersect(l.GetItemRectangle(i), New Rectangle(0, 0, b.Width, b.Height))
+                    Dim luz = From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Select b.GetPixel(x, y).GetBrightness
+                    Return luz.Any(Function(v) v < 0.35) AndAlso luz.Any(Function(v) v > 0.55)
+                End Function)
+        End Using
+    End Function
+
+    ''' <summary>The lines of dark text drawn inside the button's border: bands of rows with dark pixels.</summary>
+    Friend Shared Function Renglones(boton As Button) As Integer
+        Dim n As Integer = 0, antes As Boolean = False
+        Using b As Bitmap = Foto(boton)
+            For y As Integer = 5 To b.Height - 6
+                Dim oscura As Boolean = Enumerable.Range(5, b.Width - 10).Any(Function(x) b.GetPixel(x, y).GetBrightness < 0.3)
+                If oscura And Not antes Then n += 1
+                antes = oscura
+            Next
+        End Using
+        Return n
+    End Function
+
+    ''' <summary>Drags the scroll bar's thumb as far as the mouse goes to the left or right.</summary>
+    Friend Shared Sub Arrastra(b As ScrollBar, derecha As Boolean)
+        Dim t As Rectangle = CType(GetType(ScrollBar).GetField("thumb_pos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b), Rectangle)
+        Dim y As Integer = b.Height \ 2, x As Integer = If(derecha, b.Width, 0)
+        Evento(b, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, t.X + t.Width \ 2, y, 0))
+        Evento(b, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, x, y, 0))
+        Evento(b, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
+    ''' <summary>Clicks the scroll bar's right arrow.</summary>
+    Friend Shared Sub FlechaDerecha(b As ScrollBar)
+        Evento(b, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, b.Width - 2, b.Height \ 2, 0))
+        Evento(b, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, b.Width - 2, b.Height \ 2, 0))
+    End Sub
+
     Friend Shared Sub Pulsa(c As Control, k As Keys)
         Evento(c, "OnKeyDown", New KeyEventArgs(k))
     End Sub
@@ -160,6 +206,7 @@ Public Class NuevoEstudioTests
                 bprof.ListBase.SelectedItem = bprof.ListBase.Items.Cast(Of profesional).First(Function(p) p.apellido = "PEREZ")
                 bprof.BotonSeleccionar.PerformClick()
                 Assert.That(fn.LabelProfesional1.Text, Does.Contain("PEREZ"))
+                Assert.That({Ui.Renglones(fn.BotonGuardar), Ui.Renglones(fn.BotonComenzar)}, [Is].EqualTo({2, 2}), "the buttons' texts show on two lines")
                 Using m As New ModalAnswerer(DialogResult.OK, Ui.Pasos(Ui.Escribe("CARDIOPATIA"), Ui.Escribe("SOPLO"), Ui.Escribe("12 KG")))
                     ' history: OTROS asks a value, which is then edited; another answer is added and removed
                     fn.TabCuestionario.SelectedTab = fn.TabAntecedentes
@@ -170,6 +217,7 @@ Public Class NuevoEstudioTests
                     fn.ListOpciones.SelectedIndex = 2
                     otra = fn.ListOpciones.SelectedItem.ToString
                     fn.BotonAgregaItem.PerformClick()
+                    Assert.That(Ui.Legible(fn.ListAntecedentes), "every history answer can be read")
                     fn.BotonBorraItem.PerformClick()
                     fn.TabCuestionario.SelectedTab = fn.TabMedicacion
                     fn.ListOpciones.SelectedIndex = 0
@@ -281,11 +329,16 @@ Public Class RegistroTests
         Dim m As New List(Of ecg.marca)
         modComunicaciones.ecg.marcasToList(m)
         Assert.That(m.Select(Function(x) CInt(x.indice)), Has.One.InRange(N \ 2, N))
-        ' the scroll bar and the strip's window move the view through the record
-        fe.ScrollEstudio.Value = fe.ScrollEstudio.Minimum
-        Dim inicio As Double = fe.gECG.indiceInicial
-        fe.ScrollEstudio.Value = fe.ScrollEstudio.Minimum + 300
-        Assert.That(fe.gECG.indiceInicial - inicio, [Is].EqualTo(300).Within(1))
+        ' after Stop the view ends at the record's end, and the right arrow keeps it there
+        Dim fin As Func(Of Double) = Function() fe.gECG.indiceInicial + fe.gECG.anchoRegionInputPoints
+        Assert.That(fin(), [Is].EqualTo(modComunicaciones.ecg.CantidadPuntos).Within(5))
+        Ui.FlechaDerecha(fe.ScrollEstudio)
+        Assert.That(fin(), [Is].EqualTo(modComunicaciones.ecg.CantidadPuntos).Within(5))
+        ' the thumb and the strip's window move the view through the record, from its start to its end
+        Ui.Arrastra(fe.ScrollEstudio, False)
+        Assert.That(fe.gECG.indiceInicial, [Is].EqualTo(modComunicaciones.ecg.puntosZonaInestable).Within(5))
+        Ui.Arrastra(fe.ScrollEstudio, True)
+        Assert.That(fin(), [Is].EqualTo(modComunicaciones.ecg.CantidadPuntos).Within(5))
         Assert.That(fe.gRitmo.centroRegionNavegacion, [Is].EqualTo(fe.ScrollEstudio.Value).Within(1))
         ' a click on the strip centres its window, and the view, there
         Ui.Evento(fe.gRitmo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(fe.gRitmo.xDeIndice(1500)), 10, 0))
@@ -376,7 +429,7 @@ Public Class RegistroTests
         c.marcasToList(m)
         Dim espacio As ULong = m(0).indice
         ' a click on the trace adds one
-        fe.ScrollEstudio.Value = fe.ScrollEstudio.Minimum
+        Ui.Arrastra(fe.ScrollEstudio, False)
         Dim x As Integer = CInt(fe.gECG.xDeIndice(fe.gECG.indiceInicial + 100))
         Ui.Evento(fe.gECG, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, 20, 0))
         c.marcasToList(m)
@@ -462,16 +515,16 @@ Public Class RegistroTests
     End Sub
 
     <Test, Order(8)>
-    Public Sub WithoutTheDevicePlayReportsTheFailedConnectionAndComesBack()
+    Public Sub WithoutTheDevicePlayComesBackAndNothingIsRecorded()
         Dim pendiente As estudio = Ui.AbreEstudio("SIN EQUIPO")
         Environment.SetEnvironmentVariable("ECG_DEVICE", "absent")
         Try
             Using m As New ModalAnswerer(DialogResult.OK)
                 Ui.Pulsa(fe, Keys.F2)
-                Assert.That(m.Seen, [Is].EqualTo({mainStrings.GetString("equipo_no_conectado")}))
+                Assert.That(m.Seen, [Is].Empty)
             End Using
             Assert.That(fe.BotonPlay.Visible And fe.BotonPlay.Enabled And fe.BotonVolver.Enabled)
-            Assert.That(fe.BotonStop.Visible, [Is].False)
+            Assert.That(fe.BotonStop.Visible Or fe.BotonGuardar.Enabled, [Is].False)
         Finally
             Environment.SetEnvironmentVariable("ECG_DEVICE", Nothing)
             fe.BotonVolver.PerformClick()

@@ -220,9 +220,8 @@ Public Class VerEstudioTests
                 FV.BotonOpciones.PerformClick()
             End Using
             Assert.That(FV.gECG.inputPointsPerMm, [Is].EqualTo(modComunicaciones.equipo.pointsPerSecond / 100.0F))
-            Dim inicio As Double = FV.gECG.indiceInicial
-            FV.ScrollEstudio.Value = FV.ScrollEstudio.Maximum
-            Assert.That(FV.gECG.indiceInicial, [Is].GreaterThan(inicio + 500))
+            Ui.Arrastra(FV.ScrollEstudio, True)
+            Assert.That(FV.gECG.indiceInicial + FV.gECG.anchoRegionInputPoints, [Is].EqualTo(puntos).Within(5))
             ' the rhythm strip navigates too
             Dim r = FV.gRitmo
             AyudaEstudios.Invoca(r, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(r.xDeIndice(1500)), 10, 0))
