@@ -10,7 +10,8 @@ Friend NotInheritable Class Ui
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Foto(c As Control) As Bitmap
+    ''' <summary>The control as it is drawn.</summary>
+    Friend Shared Function Foto(c As Control) As Bitmap
         Dim b As New Bitmap(c.Width, c.Height)
         c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
         Return b
@@ -99,8 +100,7 @@ Friend NotInheritable Class Ui
     ''' antialiased) below the band's titles and beat ticks, right of the margin.</summary>
     Friend Shared Function Bandas(c As ownControls.canvas, filas As Integer) As List(Of Integer)
         Dim r As New List(Of Integer)
-        Using b As New Bitmap(c.Width, c.Height)
-            c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+        Using b As Bitmap = Foto(c)
             Dim alto As Integer = c.Height \ filas, x0 As Integer = CInt(c.areaDibujo.X + 8 * c.escalaX)
             For f As Integer = 0 To filas - 1
                 For y As Integer = CInt(f * alto + 4 * c.escalaY) To (f + 1) * alto - 1

@@ -525,8 +525,7 @@ Friend Class AyudaEstudios
 
     ''' <summary>Pixels of a canvas as shown that are near white: the traces and titles on the dark paper.</summary>
     Friend Shared Function Trazo(c As Control) As Integer
-        Using b As New Bitmap(c.Width, c.Height)
-            c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+        Using b As Bitmap = Ui.Foto(c)
             Dim n As Integer = 0
             For x As Integer = 0 To b.Width - 1 Step 2
                 For y As Integer = 0 To b.Height - 1 Step 2
