@@ -200,7 +200,7 @@ Public Class FormConfigDB
         If (resultado) Then
             Me.BotonCrearPrincipal.Enabled = True
             Me.BotonBorrarPrincipal.Enabled = True
-            msvalue = MsgBox(modMain.mainStrings.GetString("conexion_db_ok"), vbOKOnly, mainStrings.GetString("informacion").ToUpper())
+            If (mostrarMensajes) Then msvalue = MsgBox(modMain.mainStrings.GetString("conexion_db_ok"), vbOKOnly, mainStrings.GetString("informacion").ToUpper())
         Else
             Me.BotonCrearPrincipal.Enabled = False
             Me.BotonBorrarPrincipal.Enabled = False
