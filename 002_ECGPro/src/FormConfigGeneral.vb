@@ -132,8 +132,8 @@ Public Class FormConfigGeneral
         If respuesta = ownControls.printerPlus.respuestasShowPrintDialog.ok Then
 
             ' These checks must run before the stored name and orientation are overwritten below.
-            If impresoraNombre <> impresora.printerSettings.PrinterName Then BotonGuardar.Enabled = True
-            If impresoraLandscape <> impresora.printerSettings.DefaultPageSettings.Landscape Then BotonGuardar.Enabled = True
+            If impresoraNombre <> impresora.printerSettings.PrinterName Then modConfig.unsaved = True : BotonGuardar.Enabled = True
+            If impresoraLandscape <> impresora.printerSettings.DefaultPageSettings.Landscape Then modConfig.unsaved = True : BotonGuardar.Enabled = True
 
             impresoraNombre = impresora.printerSettings.PrinterName
             impresoraLandscape = impresora.printerSettings.DefaultPageSettings.Landscape
