@@ -58,6 +58,7 @@ Public Class FormInput
                 ' Single-line mode accepts on the first Enter. Multi-line mode accepts only when
                 ' the previous key was also Enter, so one Enter still breaks the line.
                 If (Not my_esmulti) Or (lastKey = Keys.Enter) Then
+                    If my_esmulti Then TextInput.Text = TextInput.Text.TrimEnd(ControlChars.Cr, ControlChars.Lf)
                     Boton1_Click()
                     Exit Sub
                 End If
