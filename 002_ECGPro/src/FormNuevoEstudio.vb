@@ -59,14 +59,14 @@ Public Class FormNuevoEstudio
                 BotonGuardar.Enabled = True
             End If
         End If
-        nuevoEstudio.idPaciente = nuevoEstudio.paciente.id
+        nuevoEstudio.idPaciente = If(IsNothing(nuevoEstudio.paciente), -1, nuevoEstudio.paciente.id)
         actualizaListPaciente()
 
         ' A blank professional replaces Nothing, so the id and ToString calls below always have an
         ' object.
         If IsNothing(nuevoEstudio.profesional) Then nuevoEstudio.profesional = New profesional(modDatabase.mainDatabase)
         nuevoEstudio.idProfesional = nuevoEstudio.profesional.id
-        updateText(LabelPaciente, nuevoEstudio.paciente.FullName)
+        updateText(LabelPaciente, If(IsNothing(nuevoEstudio.paciente), "", nuevoEstudio.paciente.FullName))
 
         updateText(LabelProfesional1, nuevoEstudio.profesional.ToString)
 
@@ -101,7 +101,7 @@ Public Class FormNuevoEstudio
         If TabCuestionario.SelectedTab Is TabMedicacion Then preparaOpcionesCuestionario(LabelTitulo2.Text, ListOpciones, ListMedicacion)
         If TabCuestionario.SelectedTab Is TabPaciente Then preparaOpcionesCuestionario(LabelTitulo2.Text, ListOpciones, ListDatosPaciente)
 
-        Call modDatabase.cargaHistoriaPaciente(nuevoEstudio.paciente.id, ListHistoria)
+        Call modDatabase.cargaHistoriaPaciente(If(IsNothing(nuevoEstudio.paciente), -1, nuevoEstudio.paciente.id), ListHistoria)
 
         TextMotivos.Text = nuevoEstudio.motivos
 
