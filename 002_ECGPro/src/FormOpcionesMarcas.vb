@@ -105,6 +105,7 @@ Public Class FormOpcionesMarcas
                 ' named member, so the caller must test each bit rather than compare for equality.
                 estado_opciones.valor = estado_opciones.valor Or respuestas.NAVEGAR
                 estado_opciones.info = estados.TERMINADO
+                DialogResult = DialogResult.OK
             End If
         End With
     End Sub
