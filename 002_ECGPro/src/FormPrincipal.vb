@@ -517,6 +517,7 @@ Public Class FormPrincipal
                 ' A patient without fechaAlta (Nothing, i.e. Date.MinValue) falls back to
                 ' DEFAULT_SEARCH_TIMESPAN days before fechaBusquedaHasta.
                 If fechaBusquedaDesde = Nothing Then fechaBusquedaDesde = fechaBusquedaHasta.Subtract(New TimeSpan(DEFAULT_SEARCH_TIMESPAN, 0, 0, 0)).Date
+                readDatabase = True
                 PreparaForm()   'actualizamos formprincipal
             End If
         Else
