@@ -79,7 +79,8 @@ Public Class FormVerEstudio
 
         Cursor.Current = Cursors.Default
         ' Filter options are available only when the study's device does its filtering on the PC.
-        BotonFiltro.Enabled = equipos.equipo.getEquipoByUsbIds(modComunicaciones.ecg.infoEstudio).manejaFiltrosEnPC
+        Dim eq As equipos.equipo = equipos.equipo.getEquipoByUsbIds(modComunicaciones.ecg.infoEstudio)
+        BotonFiltro.Enabled = eq Is Nothing OrElse eq.manejaFiltrosEnPC
     End Sub
     Private Sub FormEstudio_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         restaurar(Me)
@@ -447,6 +448,7 @@ Public Class FormVerEstudio
             .data.data = data
             br.Close()
             fs.Close()
+            System.IO.File.Delete(tmp)
 
             'guarda los datos binarios por un lado (hay que hacerlo porque es mas lento)
             editaEstudioData(.data)
