@@ -43,12 +43,14 @@ Public Class estudio_data
         Dim file As System.IO.FileStream
         file = New System.IO.FileStream(archivo, System.IO.FileMode.Create)
         Dim sw As System.IO.BinaryWriter = New System.IO.BinaryWriter(file)
+        Try
+            sw.Write(Me.data)
 
-        sw.Write(Me.data)
-
-        sw.Flush()
-        sw.Close()
-        file.Close()
+            sw.Flush()
+        Finally
+            sw.Close()
+            file.Close()
+        End Try
     End Sub
 
     Public Overrides Function ToString() As String
