@@ -79,7 +79,8 @@ Public Class FormEstudio
         End Select
 
         ' Filters can be edited only when the device filters on the PC.
-        BotonFiltro.Enabled = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio).manejaFiltrosEnPC
+        Dim eq As equipos.equipo = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio)
+        BotonFiltro.Enabled = eq Is Nothing OrElse eq.manejaFiltrosEnPC
 
     End Sub
 
@@ -262,7 +263,8 @@ Public Class FormEstudio
         ' while recording.
         BotonOpciones.Enabled = True
 
-        BotonFiltro.Enabled = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio).manejaFiltrosEnPC
+        Dim eq As equipos.equipo = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio)
+        BotonFiltro.Enabled = eq Is Nothing OrElse eq.manejaFiltrosEnPC
 
     End Sub
 
@@ -1071,6 +1073,7 @@ Public Class FormEstudio
             .data.data = bytes
             bread.Close()
             stream.Close()
+            System.IO.File.Delete(tempFile)
             .data.hora = Now()
             ' Each save inserts a new data row and links the study to it. The study itself is
             ' inserted when its id is -1 and edited otherwise.
