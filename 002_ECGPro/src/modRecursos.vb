@@ -19,8 +19,11 @@ Module modRecursos
             g = CInt(Val(p(0))) : c = CInt(Val(p(1))) : e = CInt(Val(p(2))) : f = CInt(Val(p(3)))
         Catch ex As Exception
         End Try
-        ' Values outside 0-255 throw here, outside the Try.
-        stringToColor = Color.FromArgb(g, c, e, f)
+        ' Values outside 0-255 leave the default colour.
+        Try
+            stringToColor = Color.FromArgb(g, c, e, f)
+        Catch ex As ArgumentException
+        End Try
     End Function
 
 End Module
