@@ -33,7 +33,7 @@ Public Class paciente
         ' Uses the overload taking a value because the sexo column is still being added here,
         ' while the parameterless generoString reads it. The option labels are listed in enum
         ' value order 0, 1, 2.
-        MyBase.columns_add("sexo", modMain.mainStrings.GetString("sexo"), database.enums.datatypes._byte, _GENEROS.NO_INGRESADO, "U", {modMain.mainStrings.GetString(Me.generoString(_GENEROS.NO_INGRESADO)), modMain.mainStrings.GetString(Me.generoString(_GENEROS.MACHO)), modMain.mainStrings.GetString(Me.generoString(_GENEROS.HEMBRA))})
+        MyBase.columns_add("sexo", modMain.mainStrings.GetString("sexo"), database.enums.datatypes._byte, _GENEROS.NO_INGRESADO, "U", {Me.generoString(_GENEROS.NO_INGRESADO), Me.generoString(_GENEROS.MACHO), Me.generoString(_GENEROS.HEMBRA)})
         MyBase.columns_add("fechaNacimiento", modMain.mainStrings.GetString("fechaNacimiento"), database.enums.datatypes.fecha, Nothing, "", Nothing)
         ' No stored default; get_column_value refills this column from fechaNacimiento on every
         ' read when it is marked calculada.
