@@ -293,7 +293,8 @@ Module modPrinterPlus
         tmp = mainStrings.GetString("velocidad") & ": " & ecg.Velocidad & " " & mainStrings.GetString("mm_seg") & " *** " & mainStrings.GetString("amplitud") & ": " & ecg.Amplitud & " " & mainStrings.GetString("cm_mv") & " *** " & mainStrings.GetString("derivacionRitmo") & ": " & canal_ritmo
         s.Add(New printer.printerString(tmp, fontMedicionTituloRegular, customControlDrawing.ALIGN_LEFT_UP))
 
-        If equipo.getEquipoByUsbIds(ecg.infoEstudio).manejaFiltrosEnPC Then
+        Dim eq As equipos.equipo = equipo.getEquipoByUsbIds(ecg.infoEstudio)
+        If eq Is Nothing OrElse eq.manejaFiltrosEnPC Then
             tmp = mainStrings.GetString("filtros") & ": "
             If ecg.filtros.Count > 0 Then
                 tmp = tmp & ecg.filtros(0).nombre
@@ -505,7 +506,8 @@ Module modPrinterPlus
         tmp = mainStrings.GetString("velocidad") & ": " & ecg.Velocidad & " " & mainStrings.GetString("mm_seg") & " *** " & mainStrings.GetString("amplitud") & ": " & ecg.Amplitud & " " & mainStrings.GetString("cm_mv") & " *** " & mainStrings.GetString("derivacionRitmo") & ": " & canal_ritmo
         s.Add(New printer.printerString(tmp, fontMedicionTituloRegular, customControlDrawing.ALIGN_LEFT_UP))
 
-        If equipo.getEquipoByUsbIds(ecg.infoEstudio).manejaFiltrosEnPC Then
+        Dim eq As equipos.equipo = equipo.getEquipoByUsbIds(ecg.infoEstudio)
+        If eq Is Nothing OrElse eq.manejaFiltrosEnPC Then
             tmp = mainStrings.GetString("filtros") & ": "
             If ecg.filtros.Count > 0 Then
                 tmp = tmp & ecg.filtros(0).nombre
@@ -884,7 +886,8 @@ Module modPrinterPlus
             s.Add(New printer.printerString(tmp, fontMedicionTituloRegularY, customControlDrawing.ALIGN_LEFT_UP))
             tmp = mainStrings.GetString("velocidad") & ": " & ecg.Velocidad & " " & mainStrings.GetString("mm_seg") & " *** " & mainStrings.GetString("amplitud") & ": " & ecg.Amplitud & " " & mainStrings.GetString("cm_mv") & " *** " & mainStrings.GetString("derivacionRitmo") & ": " & canal_ritmo
             s.Add(New printer.printerString(tmp, fontMedicionTituloRegularY, customControlDrawing.ALIGN_LEFT_UP))
-            If equipo.getEquipoByUsbIds(ecg.infoEstudio).manejaFiltrosEnPC Then
+            Dim eq As equipos.equipo = equipo.getEquipoByUsbIds(ecg.infoEstudio)
+            If eq Is Nothing OrElse eq.manejaFiltrosEnPC Then
                 tmp = mainStrings.GetString("filtros") & ": "
                 If ecg.filtros.Count > 0 Then
                     tmp = tmp & ecg.filtros(0).nombre
