@@ -132,12 +132,20 @@ Public Class BaseDatosTests
         Using Responde(New Dictionary(Of String, Object) From {{"telefono", "999"}})
             DobleClick(fb.ListElemento, "telefono")
         End Using
+        Using New ModalAnswerer(DialogResult.OK, Function(f)
+                                                     ' The first Enter broke the line in the box, the second accepts.
+                                                     DirectCast(f, FormInput).TextInput.Text = "CALLE 3" & vbCrLf
+                                                     Tecla(f, Keys.Enter) : Tecla(f, Keys.Enter)
+                                                     Return True
+                                                 End Function)
+            DobleClick(fb.ListElemento, "direccion")
+        End Using
         fb.BotonGuardar.PerformClick()
         ' After a restart the list is read again from the file.
         InicializaBases(False)
         fb.PreparaForm(False)
         Dim guardado As paciente = Pacientes.Single(Function(p) p.nombre = "REX")
-        Assert.That({guardado.id, guardado.telefono}, [Is].EqualTo({rex.id, "999"}))
+        Assert.That({guardado.id, guardado.telefono, guardado.direccion}, [Is].EqualTo({rex.id, "999", "CALLE 3"}))
 
         Dim luna As paciente = Pacientes.Single(Function(p) p.nombre = "LUNA")
         IDSeleccionado_set(fb.ListBase, luna.id)
@@ -310,12 +318,13 @@ Public Class BaseDatosTests
         Programa.Forms.FormConfigGeneral.BotonConfigDB.PerformClick()
         Dim fdb = Programa.Forms.FormConfigDB
         Try
-            Using New ModalAnswerer(DialogResult.OK, Function(f)
-                                                         ' The folder dialog: the user picks the new folder.
-                                                         If f.GetType.Name = "DialogForm" Then fdb.FolderBrowse.SelectedPath = nueva
-                                                         Return False
-                                                     End Function)
+            Using m As New ModalAnswerer(DialogResult.OK, Function(f)
+                                                              ' The folder dialog: the user picks the new folder.
+                                                              If f.GetType.Name = "DialogForm" Then fdb.FolderBrowse.SelectedPath = nueva
+                                                              Return False
+                                                          End Function)
                 fdb.BotonDirectorioLocal.PerformClick()
+                Assert.That(m.Seen, Has.Count.EqualTo(1), "the folder dialog, no message")
             End Using
             Assert.That(DATABASE_DIR, [Is].EqualTo(nueva & "\"))
             Assert.That(fdb.LabelDirectorioLocal.Text, [Is].EqualTo(nueva & "\"))

@@ -436,7 +436,7 @@ Public Class RegistroTests
         Assert.That(m, Has.Exactly(2).Items)
         Dim clic As ULong = m.First(Function(k) k.indice <> espacio).indice
         Dim fm As FormOpcionesMarcas = Programa.Forms.FormOpcionesMarcas
-        Dim lista As New List(Of String)
+        Dim lista As New List(Of String), cierre As DialogResult
         Using a As New ModalAnswerer(DialogResult.OK, Ui.Pasos(
             Ui.Paso(fm, Sub()
                             lista.AddRange(fm.ListMarcas.Items.Cast(Of Object).Select(Function(o) o.ToString))
@@ -447,11 +447,12 @@ Public Class RegistroTests
                             fm.BotonEliminarMarca.PerformClick()
                             fm.ListMarcas.SelectedIndex = 0
                             Ui.Evento(fm.ListMarcas, "OnDoubleClick", EventArgs.Empty)
-                            fm.Boton1.PerformClick()
+                            cierre = fm.DialogResult
                         End Sub)))
             Ui.Pulsa(fe, Keys.F5)
         End Using
         Assert.That(lista, Has.Exactly(2).Items)
+        Assert.That(cierre, [Is].EqualTo(DialogResult.OK), "the double click closes the list")
         c.marcasToList(m)
         Assert.That(m.Select(Function(k) k.indice & " " & k.descripcion), [Is].EqualTo({espacio & " EXTRASISTOLE"}))
         Assert.That(c.ECGRaw.flags.flagState(CInt(clic)), [Is].EqualTo(0))

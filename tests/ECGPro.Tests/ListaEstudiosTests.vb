@@ -109,6 +109,13 @@ Public Class ListaEstudiosTests
         FP.BotonMasEstudios.PerformClick()
         Assert.That(Lista(), [Is].EqualTo(Ids(e4)))
         Assert.That(FP.LabelFechaDesde.Text, [Is].EqualTo(Format(pacB.fechaAlta, "dd/MM/yyyy")))
+        ' again with B already the filter, after an earlier start date: back to B's first visit
+        EligeFecha(FP.BotonFechaDesde, Today.AddDays(-500))
+        FP.BotonSearch.PerformClick()
+        Assert.That(Lista(), Has.Length.EqualTo(2))
+        Selecciona(e4)
+        FP.BotonMasEstudios.PerformClick()
+        Assert.That(Lista(), [Is].EqualTo(Ids(e4)))
 
         FP.BotonVerPaciente.PerformClick()
         Assert.That(Programa.Forms.FormBasePacientes.Visible)
@@ -254,6 +261,7 @@ Public Class VerEstudioTests
             End Using
             Assert.That(FV.BotonGuardar.Enabled)
             FV.BotonGuardar.PerformClick()
+            Assert.That(IO.Directory.GetFiles(TMP_DIR, "*.tmp").Select(AddressOf IO.Path.GetFileName), Has.All.StartsWith("data_estudio_"), "no temp copy left by the save")
             FV.BotonVolver.PerformClick()
             Assert.That(Programa.Forms.FormPrincipal.Visible And Not FV.Visible)
 
