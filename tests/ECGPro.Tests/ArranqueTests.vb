@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Job 1, the start, and the rules it rests on.</summary>
+''' <summary>The start, and the rules it rests on.</summary>
 <TestFixture>
 Public Class ArranqueTests
 

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports ownControls
 
 ''' <summary>
-''' Jobs 4, 5 and 2: patients (FormBasePacientes), professionals (FormBaseProf) and the database
+''' Patients (FormBasePacientes), professionals (FormBaseProf) and the database
 ''' settings (FormConfigDB), from the main window; then the rules beneath them.
 ''' </summary>
 <TestFixture>

@@ -154,7 +154,7 @@ Friend NotInheritable Class Ui
     End Sub
 End Class
 
-''' <summary>Job 6, a new study (F1, FormNuevoEstudio and the questionnaire of modCuestionario).</summary>
+''' <summary>A new study (F1, FormNuevoEstudio and the questionnaire of modCuestionario).</summary>
 <TestFixture>
 Public Class NuevoEstudioTests
 
@@ -279,7 +279,7 @@ Public Class NuevoEstudioTests
     End Sub
 End Class
 
-''' <summary>Job 7, recording (FormEstudio), with the device stand-in playing the test's own samples.</summary>
+''' <summary>Recording (FormEstudio), with the device stand-in playing the test's own samples.</summary>
 <TestFixture>
 Public Class RegistroTests
 
@@ -534,7 +534,7 @@ Public Class RegistroTests
     End Sub
 End Class
 
-''' <summary>Job 8, the quick ECG (F2): patient data typed in FormOpcionesEcgRapido, recorded, nothing saved.</summary>
+''' <summary>The quick ECG (F2): patient data typed in FormOpcionesEcgRapido, recorded, nothing saved.</summary>
 <TestFixture>
 Public Class EcgRapidoTests
 

@@ -130,7 +130,7 @@ Friend Module Informes
     End Sub
 End Module
 
-''' <summary>Job 11: print and PDF of every report, through FormImpresion and the PDF buttons.</summary>
+''' <summary>Print and PDF of every report, through FormImpresion and the PDF buttons.</summary>
 <TestFixture>
 Public Class ImpresionTests
 
@@ -330,7 +330,7 @@ Public Class ImpresionTests
 
 End Class
 
-''' <summary>Job 3: the general settings (FormConfigGeneral), and the language switch beneath it.</summary>
+''' <summary>The general settings (FormConfigGeneral), and the language switch beneath it.</summary>
 <TestFixture>
 Public Class ConfigGeneralTests
 
@@ -465,7 +465,7 @@ Public Class ConfigGeneralTests
 
 End Class
 
-''' <summary>Job 13: About.</summary>
+''' <summary>About.</summary>
 <TestFixture>
 Public Class AcercaDeTests
 
@@ -492,7 +492,7 @@ Public Class AcercaDeTests
 
 End Class
 
-''' <summary>Job 14: Exit, and the confirmation beneath it.</summary>
+''' <summary>Exit, and the confirmation beneath it.</summary>
 <TestFixture>
 Public Class SalirTests
 

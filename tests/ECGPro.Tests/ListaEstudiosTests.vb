@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Job 9, the study list of the main window with its filters, and the rules of its search.</summary>
+''' <summary>The study list of the main window with its filters, and the rules of its search.</summary>
 <TestFixture>
 Public Class ListaEstudiosTests
 
@@ -181,7 +181,7 @@ Public Class ListaEstudiosTests
 
 End Class
 
-''' <summary>Job 10, viewing a stored study (FormVerEstudio), and reading a study back from its data row.</summary>
+''' <summary>Viewing a stored study (FormVerEstudio), and reading a study back from its data row.</summary>
 <TestFixture>
 Public Class VerEstudioTests
 
@@ -316,7 +316,7 @@ Public Class VerEstudioTests
 
 End Class
 
-''' <summary>Job 12, measurements (FormMediciones) behind the study's purchase flags, and their arithmetic.</summary>
+''' <summary>Measurements (FormMediciones) behind the study's purchase flags, and their arithmetic.</summary>
 <TestFixture>
 Public Class MedicionesTests
 
