@@ -12,16 +12,16 @@ Module modRecursos
     End Enum
 
     Public Function stringToColor(t As String) As Color
-        Dim c As Integer, e As Integer, f As Integer, g As Integer
+        Dim alfa As Integer, rojo As Integer, verde As Integer, azul As Integer
         Dim p() As String = Split(t, ",", , vbTextCompare)
         Try
             ' Missing fields stay 0: "255,10,20" gives blue 0.
-            g = CInt(Val(p(0))) : c = CInt(Val(p(1))) : e = CInt(Val(p(2))) : f = CInt(Val(p(3)))
+            alfa = CInt(Val(p(0))) : rojo = CInt(Val(p(1))) : verde = CInt(Val(p(2))) : azul = CInt(Val(p(3)))
         Catch ex As Exception
         End Try
         ' Values outside 0-255 leave the default colour.
         Try
-            stringToColor = Color.FromArgb(g, c, e, f)
+            stringToColor = Color.FromArgb(alfa, rojo, verde, azul)
         Catch ex As ArgumentException
         End Try
     End Function
