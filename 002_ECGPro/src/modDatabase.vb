@@ -760,7 +760,7 @@ Public Module modDatabase
 
     End Sub
 
-    Public Sub leeEstudiosData(leeEstudios As Boolean, Optional _select As String = "*", Optional _where As String = "", Optional _orderby As String = "")
+    Public Sub leeEstudiosData(showMsg As Boolean, Optional _select As String = "*", Optional _where As String = "", Optional _orderby As String = "")
 
         Dim comando As String
 
@@ -797,11 +797,11 @@ Public Module modDatabase
             Return New estudio_data(dataDatabase)
         End If
 
-        For Each estudio In EstudiosData
-            With estudio
+        For Each estudioData In EstudiosData
+            With estudioData
                 Select Case True
                     Case .id = estudioID
-                        Return estudio
+                        Return estudioData
                 End Select
             End With
         Next
