@@ -141,9 +141,9 @@ Module modPantalla
         End If
     End Sub
 
-    Public Sub setIdioma(ByVal i As String)
+    Public Sub setIdioma(ByVal nombreIdioma As String)
         ' Matching ignores case, and any other value leaves the language unchanged.
-        Select Case i.ToUpper
+        Select Case nombreIdioma.ToUpper
             Case "CASTELLANO"
                 modPantalla.cambiarIdioma("es")
             Case "ENGLISH"
@@ -165,7 +165,7 @@ Module modPantalla
 
     End Sub
 
-    Public Function MiCombo(ByVal l() As Object _
+    Public Function MiCombo(ByVal opciones() As Object _
                             , ByVal current As Object _
                             , Optional ByVal titulo As String = "EMPTY" _
                             , Optional ByVal retornaIndice As Boolean = False) As Object
@@ -176,7 +176,7 @@ Module modPantalla
 
             'carga los items
             .ComboList.Items.Clear()
-            .ComboList.Items.AddRange(l)
+            .ComboList.Items.AddRange(opciones)
 
             ' si el valor actual no está en la lista, selecciona el primero
             If Not .ComboList.Items.Contains(current) Then
