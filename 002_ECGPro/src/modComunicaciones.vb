@@ -44,7 +44,7 @@ Module modComunicaciones
     Public Sub USBWrite(ByVal bufferOut As List(Of Byte))
         ' Puts a 0 byte first. The caller's list is changed as well.
         bufferOut.Insert(0, 0)
-        Dim toSend As Boolean = usb.worker.Write(bufferOut.ToArray)
+        usb.worker.Write(bufferOut.ToArray)
     End Sub
 
     Public Sub USBonTimeout() Handles usb.Timeout
@@ -122,7 +122,7 @@ Module modComunicaciones
 
     Public Sub USBdesconectar()
         If usb IsNot Nothing Then
-            Dim tmpret As Boolean = usb.Desconectar
+            usb.Desconectar()
             ' Waits, still pumping messages, until the worker is no longer busy before resetting
             ' the state.
             Do
@@ -138,7 +138,7 @@ Module modComunicaciones
     End Sub
 
     Public Sub destruirUSB_SERIE()
-        Dim tmpret As Boolean = usb.Desconectar
+        usb.Desconectar()
         usb.Kill()
         If usb IsNot Nothing Then
             usb = Nothing

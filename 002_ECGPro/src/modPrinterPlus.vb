@@ -115,8 +115,6 @@ Module modPrinterPlus
     Public Sub paginaPrueba_imprimir()
         If printer.showDialog() = True Then
 
-            Dim columns As New List(Of printer.printerTable.printerTableColumn)
-
             Dim s As New List(Of printer.printableObject)
 
             printHeader(s)

@@ -87,12 +87,12 @@ Public Class paciente
     End Property
     Public ReadOnly Property generoString As String
         Get
-            Return mainStrings.GetString(Me.genero.ToString.ToLower).ToString
+            Return mainStrings.GetString(Me.genero.ToString.ToLower)
         End Get
     End Property
     Public ReadOnly Property generoString(g As _GENEROS) As String
         Get
-            Return mainStrings.GetString(g.ToString.ToLower).ToString
+            Return mainStrings.GetString(g.ToString.ToLower)
         End Get
     End Property
     Public Property historiaClinica As String
