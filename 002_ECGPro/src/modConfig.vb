@@ -102,12 +102,12 @@ Module modConfig
 
         freq_linea = frecuencias_linea._50HZ
 
-        ' Each filter index goes with the name set next to it; writeConfig stores both.
-        fil_linea = 0
+        ' Each filter's on/off flag goes with the name set next to it; writeConfig stores both.
+        fil_linea = enumSiNo.no
         fil_linea_name = "ESTANDAR"
-        fil_lineaBasal = 1
+        fil_lineaBasal = enumSiNo.si
         fil_lineaBasal_name = "0.1Hz"
-        fil_pasabajos = 1
+        fil_pasabajos = enumSiNo.si
         fil_pasabajos_name = "35Hz"
 
         sonidoQRS = 1
@@ -123,8 +123,8 @@ Module modConfig
 
     Public Sub checkConfig()
         ' Si se inicializan parámetros fuera de rango
-        fil_lineaBasal = 1
-        fil_pasabajos = 1
+        fil_lineaBasal = enumSiNo.si
+        fil_pasabajos = enumSiNo.si
     End Sub
 
     ''' <summary>
