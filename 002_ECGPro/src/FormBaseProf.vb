@@ -102,8 +102,7 @@ Public Class FormBaseProf
     ''' to globalprof are not shown.
     ''' </summary>
     Private Sub BotonCancelar_Click() Handles BotonCancelar.Click, BotonCancelar.Click
-        Dim gp As Boolean
-        gp = LockWindowUpdate(Me.Handle.ToInt32)
+        LockWindowUpdate(Me.Handle.ToInt32)
         Call Me.actualizaListElementos()
         Me.BotonGuardar.Enabled = False
         Me.BotonCancelar.Enabled = False
@@ -113,7 +112,7 @@ Public Class FormBaseProf
         Me.ListElemento.ShowSelect = False
         Me.ListElemento.EditMode = False
         Me.lockkeys = False
-        gp = LockWindowUpdate(0)
+        LockWindowUpdate(0)
     End Sub
 
     ''' <summary>
@@ -177,9 +176,7 @@ Public Class FormBaseProf
     ''' reloaded item.
     ''' </summary>
     Private Sub BotonGuardar_Click() Handles BotonGuardar.Click, BotonGuardar.Click
-        Dim gp As Boolean
-
-        gp = LockWindowUpdate(Me.Handle.ToInt32)
+        LockWindowUpdate(Me.Handle.ToInt32)
         Me.ListElemento.BeginUpdate()
         Me.ListBase.BeginUpdate()
         If Me.globalprof.id = -1 Then
@@ -204,7 +201,7 @@ Public Class FormBaseProf
         Me.ListElemento.ShowSelect = False
         Me.ListElemento.EditMode = False
         Me.lockkeys = False
-        gp = LockWindowUpdate(0)
+        LockWindowUpdate(0)
     End Sub
 
     Private Sub BotonEliminar_Click() Handles BotonEliminar.Click
@@ -215,8 +212,7 @@ Public Class FormBaseProf
         End If
 
         If MsgBox(mainStrings.GetString("aviso_borra_prof") & ChrW(13) & ChrW(10) & mainStrings.GetString("confirma_borrar"), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, mainStrings.GetString("atencion").ToUpper) = MsgBoxResult.Yes Then
-            Dim gp As Boolean
-            gp = LockWindowUpdate(Me.Handle.ToInt32)
+            LockWindowUpdate(Me.Handle.ToInt32)
             Me.ListElemento.BeginUpdate()
             Me.ListBase.BeginUpdate()
             ' The pick result is cleared before the delete when it is the record being removed.
@@ -231,7 +227,7 @@ Public Class FormBaseProf
             Call leeProfesionales(True, "*", "", "")
             Me.ListBase.EndUpdate()
             Me.ListElemento.EndUpdate()
-            gp = LockWindowUpdate(0)
+            LockWindowUpdate(0)
         End If
     End Sub
 
@@ -294,11 +290,9 @@ Public Class FormBaseProf
     End Sub
 
     Public Sub actualizaListElementos()
-        Dim gp As Boolean
-
         ' LockWindowUpdate is a Win32 call that freezes drawing of the window. Each lock on
         ' Me.Handle must be followed by LockWindowUpdate(0), or the window stays frozen.
-        gp = LockWindowUpdate(Me.Handle.ToInt32)
+        LockWindowUpdate(Me.Handle.ToInt32)
 
         Me.ListElemento.BeginUpdate()
         Me.ListElemento.DataSource = Nothing
@@ -313,7 +307,7 @@ Public Class FormBaseProf
         End If
         Me.ListElemento.EndUpdate()
 
-        gp = LockWindowUpdate(0)
+        LockWindowUpdate(0)
 
     End Sub
 
@@ -378,7 +372,7 @@ Public Class FormBaseProf
                     resultadoEdicion = Nothing
                     objetoRtn = respuestasEdicion.CANCELO
                 Else
-                    resultadoEdicion = CObj(day_edit)
+                    resultadoEdicion = day_edit
                 End If
             Case Else
                 If myColumn.valueList Is Nothing Then

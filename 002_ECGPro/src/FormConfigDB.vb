@@ -164,17 +164,16 @@ Public Class FormConfigDB
 
     Private Sub BotonAbrirCarpetaLocal_Click() Handles BotonAbrirCarpetaLocal.Click
         ' The folder goes with this system's separator: Mono reads "\" in the arguments as an escape.
-        Dim myProcess As Process = Process.Start("explorer.exe", modRecursos.DATABASE_DIR.Replace("\"c, IO.Path.DirectorySeparatorChar))
+        Process.Start("explorer.exe", modRecursos.DATABASE_DIR.Replace("\"c, IO.Path.DirectorySeparatorChar))
     End Sub
 
     Private Sub BotonDirectorioLocal_Click() Handles BotonDirectorioLocal.Click
         Dim fb As FolderBrowserDialog = Me.FolderBrowse
-        Dim d As DialogResult
 
         fb.SelectedPath = modRecursos.DATABASE_DIR
         fb.RootFolder = Environment.SpecialFolder.MyComputer
         fb.ShowNewFolderButton = True
-        d = fb.ShowDialog()
+        fb.ShowDialog()
         ' Cancel leaves SelectedPath at the preset folder, so the next check returns without
         ' changes.
         If (fb.SelectedPath.Trim() = "") Then Return

@@ -105,7 +105,7 @@ Public Class FormNuevoEstudio
 
         TextMotivos.Text = nuevoEstudio.motivos
 
-        Dim q = ListAntecedentes.Focus()
+        ListAntecedentes.Focus()
     End Sub
 
     Private Sub FormAcercaDe_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -414,7 +414,7 @@ Public Class FormNuevoEstudio
             End If
             If TabCuestionario.SelectedTab Is TabAntecedentes Then objeto_exclusivo.addOption(ListOpciones, ListAntecedentes, itemToAdd, modCuestionario.antecedentes)
             If TabCuestionario.SelectedTab Is TabMedicacion Then objeto_exclusivo.addOption(ListOpciones, ListMedicacion, itemToAdd, modCuestionario.medicacion)
-            If TabCuestionario.SelectedTab Is TabPaciente Then Dim override = objeto_exclusivo.addOption(ListOpciones, ListDatosPaciente, itemToAdd, modCuestionario.datos_paciente())
+            If TabCuestionario.SelectedTab Is TabPaciente Then objeto_exclusivo.addOption(ListOpciones, ListDatosPaciente, itemToAdd, modCuestionario.datos_paciente())
         Else
             BotonAgregaItem.Enabled = False
         End If

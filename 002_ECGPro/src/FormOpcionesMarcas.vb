@@ -175,7 +175,7 @@ Public Class FormOpcionesMarcas
 
     Private Sub BotonAgregarMarca_Click() Handles BotonAgregarMarca.Click
 
-        Dim form = MsgBox(mainStrings.GetString("agregar_marcador_explicacion"), MsgBoxStyle.Information, mainStrings.GetString("informacion").ToUpper)
+        MsgBox(mainStrings.GetString("agregar_marcador_explicacion"), MsgBoxStyle.Information, mainStrings.GetString("informacion").ToUpper)
 
     End Sub
 

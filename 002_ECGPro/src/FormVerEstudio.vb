@@ -436,7 +436,7 @@ Public Class FormVerEstudio
             Dim tmp As String = TMP_DIR & Format(Now, "ddMMyyyyHHmmss") & ".tmp"
             ' The ECG is written to a binary file and read back as bytes to get the blob stored in
             ' the database.
-            Dim saved As Boolean = modComunicaciones.ecg.saveToFile(tmp, fileWork.tagging.fileFormat.binary)
+            modComunicaciones.ecg.saveToFile(tmp, fileWork.tagging.fileFormat.binary)
             Dim fs As New System.IO.FileStream(tmp, IO.FileMode.Open)
             Dim br As New System.IO.BinaryReader(fs)
 
