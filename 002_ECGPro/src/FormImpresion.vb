@@ -32,7 +32,7 @@ Public Class FormImpresion
     End Sub
 
     Private Sub BotonOk_Click() Handles Boton1.Click
-        Dim orientacion As ownControls.printer.ESTADOS_LANDSCAPE = 0
+        Dim orientacion As ownControls.printer.ESTADOS_LANDSCAPE = ownControls.printer.ESTADOS_LANDSCAPE.NO_ASSIGNED
         If CheckApaisada.Checked Then
             orientacion = ownControls.printer.ESTADOS_LANDSCAPE.landscape
         Else

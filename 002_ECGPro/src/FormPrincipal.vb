@@ -251,7 +251,7 @@ Public Class FormPrincipal
     End Sub
 
     Private Sub BotonSalir_Click() Handles BotonSalir.Click
-        Dim res As Boolean = salirDelPrograma()
+        salirDelPrograma()
     End Sub
 #End Region
 
@@ -322,15 +322,15 @@ Public Class FormPrincipal
                 .Clear()
                 ' Each item is "key + vbCrLf + TITLE + vbCrLf + value". ListDatos_ShowFull splits
                 ' on this exact layout, so the order and separators must stay as they are.
-                Dim t1 As Integer = .Add("hora" + vbCrLf + mainStrings.GetString("fecha_hora_estudio").ToUpper + vbCrLf + estudioCargado.hora)
+                .Add("hora" + vbCrLf + mainStrings.GetString("fecha_hora_estudio").ToUpper + vbCrLf + estudioCargado.hora)
                 .Add("paciente" + vbCrLf + mainStrings.GetString("paciente").ToUpper + vbCrLf + estudioCargado.paciente.FullName)
-                Dim d1 As Integer = .Add("descripcion" + vbCrLf + mainStrings.GetString("especie_raza_genero").ToUpper + vbCrLf + estudioCargado.paciente.FullDescription)
+                .Add("descripcion" + vbCrLf + mainStrings.GetString("especie_raza_genero").ToUpper + vbCrLf + estudioCargado.paciente.FullDescription)
                 .Add("edad" + vbCrLf + mainStrings.GetString("edad").ToUpper + vbCrLf + estudioCargado.edadPaciente)
-                Dim d2 As Integer = .Add("datos_paciente" + vbCrLf + mainStrings.GetString("datos_paciente").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.datosPaciente, mainStrings.GetString("no_ingresado").ToUpper))
+                .Add("datos_paciente" + vbCrLf + mainStrings.GetString("datos_paciente").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.datosPaciente, mainStrings.GetString("no_ingresado").ToUpper))
                 .Add("profesional" + vbCrLf + mainStrings.GetString("profesional").ToUpper + vbCrLf + estudioCargado.profesional.ToString)
-                Dim m1 As Integer = .Add("motivos" + vbCrLf + mainStrings.GetString("motivos_estudio").ToUpper + vbCrLf + estudioCargado.motivos)
-                Dim a1 As Integer = .Add("antecedentes" + vbCrLf + mainStrings.GetString("antecedentes").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.antecedentes, mainStrings.GetString("ninguno").ToUpper))
-                Dim m2 As Integer = .Add("medicacion" + vbCrLf + mainStrings.GetString("tratamiento_actual").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.medicacion, mainStrings.GetString("ninguno").ToUpper))
+                .Add("motivos" + vbCrLf + mainStrings.GetString("motivos_estudio").ToUpper + vbCrLf + estudioCargado.motivos)
+                .Add("antecedentes" + vbCrLf + mainStrings.GetString("antecedentes").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.antecedentes, mainStrings.GetString("ninguno").ToUpper))
+                .Add("medicacion" + vbCrLf + mainStrings.GetString("tratamiento_actual").ToUpper + vbCrLf + ownControls.objeto_exclusivo.xmlToText(estudioCargado.medicacion, mainStrings.GetString("ninguno").ToUpper))
             End With
             .EndUpdate()
         End With
@@ -410,7 +410,7 @@ Public Class FormPrincipal
         ' Nothing happens when the filters already hold their defaults. The search runs before
         ' PreparaForm, and PreparaForm does not search again because readDatabase is False by
         ' then.
-        If (Not (pacienteBusqueda Is Nothing)) Or (fechaBusquedaHasta <> Today) Or (fechaBusquedaDesde.Date <> Today.Subtract(New TimeSpan(DEFAULT_SEARCH_TIMESPAN, 0, 0, 0)).Date) Or (estadoBusqueda <> 0) Then
+        If (Not (pacienteBusqueda Is Nothing)) Or (fechaBusquedaHasta <> Today) Or (fechaBusquedaDesde.Date <> Today.Subtract(New TimeSpan(DEFAULT_SEARCH_TIMESPAN, 0, 0, 0)).Date) Or (estadoBusqueda <> estado_busqueda.TODOS) Then
             estadoBusqueda = estado_busqueda.TODOS
             pacienteBusqueda = Nothing
             fechaBusquedaHasta = Today.Date
@@ -465,7 +465,7 @@ Public Class FormPrincipal
             End If
         End If
 
-        If estadoBusqueda <> 0 Then
+        If estadoBusqueda <> estado_busqueda.TODOS Then
             If Trim(filtroWhere).Equals("") Then
                 filtroWhere = "(estadoEstudio = '" & (estadoBusqueda - 1) & "')"
             Else
@@ -646,7 +646,7 @@ Public Class FormPrincipal
     End Sub
 
     Private Sub BotonPDF_Click() Handles BotonPDF.Click
-        Dim landscape As ownControls.printer.ESTADOS_LANDSCAPE = 0
+        Dim landscape As ownControls.printer.ESTADOS_LANDSCAPE = ownControls.printer.ESTADOS_LANDSCAPE.NO_ASSIGNED
         If ListBase.SelectedIndex < 0 Then
             sinEstudioSeleccionado()
             Exit Sub
