@@ -31,14 +31,14 @@ Public Class FormAcercaDe
             updateText(Me.LabelPC, textoCPU.Trim)
 
             strMhz = My.Computer.Info.TotalPhysicalMemory
-            Dim MaxMemoryGBytes As Long
-            ' MaxMemoryGBytes holds megabytes rounded to a whole Long: 8589934592 bytes / 1024 /
+            Dim memoriaMBytes As Long
+            ' Megabytes rounded to a whole Long: 8589934592 bytes / 1024 /
             ' 1024 = 8192, shown as "8192.00 Mbytes (8.00 Gbytes)".
-            MaxMemoryGBytes = Val(strMhz) / 1024
-            MaxMemoryGBytes = MaxMemoryGBytes / 1024
+            memoriaMBytes = Val(strMhz) / 1024
+            memoriaMBytes = memoriaMBytes / 1024
 
-            textoCPU = "RAM: " & Format(MaxMemoryGBytes, "#.00") _
-                & " Mbytes (" & Format(MaxMemoryGBytes / 1024, "#.00") & " Gbytes)"
+            textoCPU = "RAM: " & Format(memoriaMBytes, "#.00") _
+                & " Mbytes (" & Format(memoriaMBytes / 1024, "#.00") & " Gbytes)"
             updateText(Me.LabelPC2, textoCPU.Trim)
         Catch ex As Exception
 
@@ -91,8 +91,6 @@ Public Class FormAcercaDe
 
     Private Sub BotonAyuda_Click() Handles BotonAyuda.Click
         Dim file As String = My.Application.Info.DirectoryPath & "\help\EcgProVet.chm"
-        Dim H As New HelpProvider
-        H.HelpNamespace = file
         Help.ShowHelp(Me, file, HelpNavigator.TableOfContents, "")
         Exit Sub
     End Sub
