@@ -337,12 +337,12 @@ Public Class FormEstudio
 
         End Select
 
-        Dim e As equipos.equipo = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio)
+        Dim eq As equipos.equipo = equipos.equipo.getEquipoByUsbIds(ecg.infoEstudio)
         ' If no device matches the stored ids, the filter button is left enabled.
-        If e Is Nothing Then
+        If eq Is Nothing Then
             BotonFiltro.Enabled = True
         Else
-            BotonFiltro.Enabled = e.manejaFiltrosEnPC
+            BotonFiltro.Enabled = eq.manejaFiltrosEnPC
         End If
 
     End Sub
@@ -1091,18 +1091,18 @@ Public Class FormEstudio
     End Sub
 
     Private Sub BotonResultados_Click() Handles BotonResultados.Click
-        Dim s1 As String
-        Dim s2 As String
+        Dim resultadosAnteriores As String
+        Dim nuevosResultados As String
 
-        s1 = nuevoEstudio.resultados
-        If s1 Is Nothing Then s1 = ""
+        resultadosAnteriores = nuevoEstudio.resultados
+        If resultadosAnteriores Is Nothing Then resultadosAnteriores = ""
 
-        s2 = MiInputBox(modMain.mainStrings.GetString("resultados_estudio"), s1, True, False, False, False)
+        nuevosResultados = MiInputBox(modMain.mainStrings.GetString("resultados_estudio"), resultadosAnteriores, True, False, False, False)
 
         ' Empty or unchanged text is ignored, so results cannot be cleared to an empty string
         ' here.
-        If Not s2 = s1 And Not s2 = "" Then
-            nuevoEstudio.resultados = s2
+        If Not nuevosResultados = resultadosAnteriores And Not nuevosResultados = "" Then
+            nuevoEstudio.resultados = nuevosResultados
             nuevoEstudio.estadoEstudio = ECGPro.estudio.ESTADOS_ESTUDIO.REALIZADO_CON_RESULTADOS
             BotonGuardar.Enabled = True
         End If
