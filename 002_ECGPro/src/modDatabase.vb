@@ -60,7 +60,7 @@ Public Module modDatabase
             creaTablas_dataDB()
             .databaseName = DB_data + ".ddb"
             .databasePath = DATABASE_DIR
-            resultado = .checkDatabase(crear, True)
+            resultado = .checkDatabase(crear, True) And resultado
         End With
 
         FormBasePacientes.readDatabase = True
@@ -74,7 +74,6 @@ Public Module modDatabase
         mainDatabase.closeConnection()
         dataDatabase.closeConnection()
 
-        resultado = True
         writeConfig()
 
         Return resultado
@@ -163,8 +162,8 @@ Public Module modDatabase
     End Sub
 
     ''' <summary>
-    ''' Returns -1 for Nothing; otherwise returns the id stored back into item_agregar. The
-    ''' connection is opened and closed around this one insert.
+    ''' Returns -1 for Nothing; otherwise returns the id stored back into item_agregar, which a
+    ''' failed insert leaves as it was. The connection is opened and closed around this one insert.
     ''' </summary>
     Private Function agregaItem(ByRef DB As dbManager, table As dbManager.table, ByRef item_agregar As databaseReady) As Long
 
@@ -178,7 +177,7 @@ Public Module modDatabase
         Dim resultado As Boolean = DB.addRow(table, item_agregar)
 
         'UPDATE ID
-        item_agregar.id = DB.getLastID
+        If resultado Then item_agregar.id = DB.getLastID
 
         'CLOSE DATABASE
         DB.closeConnection()

@@ -272,6 +272,13 @@ Public Class BaseDatosTests
             NuevoPaciente("PRUEBITA", "")
             leePacientes(False)
             Assert.That(Pacientes.Select(Function(p) p.nombre), [Is].EqualTo({"PRUEBITA"}))
+            ' Without its data file the database is not connected, and no message says it is.
+            File.Delete(Directory.GetFiles(dir, "PRUEBA_*.ddb").Single)
+            Using m As New ModalAnswerer()
+                fdb.BotonConectarPrincipal.PerformClick()
+                Assert.That(m.Seen, Has.No.Member(mainStrings.GetString("conexion_db_ok")))
+            End Using
+            Assert.That(fdb.BotonBorrarPrincipal.Enabled, [Is].False)
 
             Assert.That(elegir("ECGPROVET"), [Is].EquivalentTo({"ECGPROVET", "PRUEBA"}))
             Using New ModalAnswerer()
